@@ -1,0 +1,2 @@
+CREATE TABLE IF NOT EXISTS UserAccounts (UserID INTEGER PRIMARY KEY, FirstName TEXT, Surname TEXT);
+CREATE TABLE IF NOT EXISTS SystemSettings (MaintenanceModeUserID INTEGER);
