@@ -49,13 +49,9 @@ Public Class MaintenancePageTests
         Return Client.GetStringAsync(Site.Page).Result
     End Function
 
-    Private Shared Sub SetMaintenanceModeUser(userID As Integer, firstName As String, surname As String, maintenanceModeUserID As Integer)
-        Site.Sql($"DELETE FROM UserAccounts; DELETE FROM SystemSettings; INSERT INTO UserAccounts VALUES ({userID}, '{firstName}', '{surname}'); INSERT INTO SystemSettings VALUES ({maintenanceModeUserID});")
-    End Sub
-
     <Fact>
     Public Sub ShowsTheMaintenanceModeAccountEncodedOnce()
-        SetMaintenanceModeUser(7, "O&Brien", "O&amp;Brien<b>", 7)
+        Site.Sql("DELETE FROM UserAccounts; DELETE FROM SystemSettings; INSERT INTO UserAccounts VALUES (7, 'O&Brien', 'O&amp;Brien<b>'); INSERT INTO SystemSettings VALUES (7);")
         Dim html = GetPage()
         Assert.Contains("<span id=""UserID"">UserID: 7</span>", html)
         Assert.Contains("<span id=""FirstName"">FirstName: O&amp;Brien</span>", html)
@@ -64,7 +60,7 @@ Public Class MaintenancePageTests
 
     <Fact>
     Public Sub ShowsUnknownWhenNoAccountMatches()
-        SetMaintenanceModeUser(7, "Ann", "Lee", 8)
+        Site.Sql("DELETE FROM UserAccounts; DELETE FROM SystemSettings; INSERT INTO UserAccounts VALUES (7, 'Ann', 'Lee'); INSERT INTO SystemSettings VALUES (8);")
         Dim html = GetPage()
         Assert.Contains("<span id=""UserID"">UserID: Unknown</span>", html)
         Assert.Contains("<span id=""FirstName"">FirstName: Unknown</span>", html)
