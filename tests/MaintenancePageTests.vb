@@ -14,20 +14,27 @@ Public Class Site
     Private ReadOnly Server As Process
 
     Public Sub New()
+        ' Another server left on the port would answer in this one's place.
+        If Answers() Then Throw New InvalidOperationException("Port 8190 is taken")
         Dim start As New ProcessStartInfo(Path.Combine(Root, "start"))
         start.Environment("PORT") = "8190"
         Server = Process.Start(start)
-        Using client As New HttpClient()
-            For attempt = 1 To 240
-                Try
-                    If client.GetAsync(Page).Result.IsSuccessStatusCode Then Return
-                Catch ex As AggregateException
-                End Try
-                Threading.Thread.Sleep(500)
-            Next
-        End Using
+        For attempt = 1 To 240
+            If Answers() Then Return
+            Threading.Thread.Sleep(500)
+        Next
         Throw New TimeoutException("The site did not answer at " & Page)
     End Sub
+
+    Private Shared Function Answers() As Boolean
+        Using client As New HttpClient()
+            Try
+                Return client.GetAsync(Page).Result.IsSuccessStatusCode
+            Catch ex As AggregateException
+                Return False
+            End Try
+        End Using
+    End Function
 
     Public Shared Sub Sql(statements As String)
         Dim sqlite = Process.Start(New ProcessStartInfo("sqlite3", {Path.Combine(Root, "src/App_Data/site.db"), statements}))
