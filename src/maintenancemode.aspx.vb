@@ -39,12 +39,13 @@ Partial Class help_maintenancemode
     Public Sub GetMaintenanceModeUserInfo()
 
         Dim SQLStatement As String = ""
-        Dim Reader As OleDb.OleDbDataReader
-        Dim ExecuteSQL As OleDb.OleDbCommand
+        Dim Reader As OleDb.OleDbDataReader = Nothing
+        Dim ExecuteSQL As OleDb.OleDbCommand = Nothing
+        Dim AccountTypesConn As OleDb.OleDbConnection = Nothing
 
         Try
 
-            Dim AccountTypesConn As New OleDb.OleDbConnection("Provider=SQLNCLI11;" & ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
+            AccountTypesConn = New OleDb.OleDbConnection("Provider=SQLNCLI11;" & ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
             AccountTypesConn.Open()
 
 
@@ -77,10 +78,6 @@ Partial Class help_maintenancemode
 
             End If
 
-            Reader.Dispose()
-            ExecuteSQL.Dispose()
-            AccountTypesConn.Dispose()
-
         Catch ex As Exception
 
             ' The page still renders after an error.
@@ -90,6 +87,13 @@ Partial Class help_maintenancemode
             Common.AddDebugInfoData("General Error", "Error Code = " & ex.Message.ToString & ", StackTrace = " & ex.StackTrace.ToString, "Error")
 
             Exit Sub
+
+        Finally
+
+            ' Runs on the error path too, so the reader and connection are always released.
+            If Reader IsNot Nothing Then Reader.Dispose()
+            If ExecuteSQL IsNot Nothing Then ExecuteSQL.Dispose()
+            If AccountTypesConn IsNot Nothing Then AccountTypesConn.Dispose()
 
         End Try
 
