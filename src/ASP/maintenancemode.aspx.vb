@@ -144,7 +144,7 @@ Namespace ASP
             Dim codeBlock As New Telerik.Web.UI.RadCodeBlock()
             ' A render delegate replaces the block's default rendering, so this block outputs only
             ' what __Render__control7 writes. Any child controls added to it would not render.
-            CType(codeBlock, Control).SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__Render__control7))
+            codeBlock.SetRenderMethodDelegate(New RenderMethod(AddressOf Me.__Render__control7))
             Me.__PageInspector_SetTraceData(New Object() {codeBlock, Nothing, 704, 980, False})
             Return codeBlock
         End Function
@@ -253,7 +253,7 @@ Namespace ASP
             ' Assigning the field before the children are added lets page code reach the block by
             ' its field while the tree is still being built.
             Me.RadCodeBlock1 = codeBlock
-            CType(codeBlock, Control).ID = "RadCodeBlock1"
+            codeBlock.ID = "RadCodeBlock1"
             ' The script sits inside a RadCodeBlock so the Telerik AJAX manager can render it
             ' within a page that it updates by AJAX.
             Dim script As LiteralControl = Me.__BuildControl__control9()
@@ -318,10 +318,10 @@ Namespace ASP
         Private Function __BuildControlRadScriptManager1() As Telerik.Web.UI.RadScriptManager
             Dim scriptManager As New Telerik.Web.UI.RadScriptManager()
             Me.RadScriptManager1 = scriptManager
-            CType(scriptManager, Control).ID = "RadScriptManager1"
+            scriptManager.ID = "RadScriptManager1"
             ' The timeout is in seconds, so 3600 lets an asynchronous postback run for up to one
             ' hour.
-            CType(scriptManager, Global.System.Web.UI.ScriptManager).AsyncPostBackTimeout = 3600
+            scriptManager.AsyncPostBackTimeout = 3600
             Me.__PageInspector_SetTraceData(New Object() {scriptManager, Nothing, 3316, 119, False})
             Return scriptManager
         End Function
@@ -416,8 +416,8 @@ Namespace ASP
             Me.RadAjaxManager1 = ajaxManager
             ' The theme skin is applied before the ID and the other settings, so values set here
             ' override any matching values from the skin.
-            CType(ajaxManager, Control).ApplyStyleSheetSkin(CType(Me, Page))
-            CType(ajaxManager, Control).ID = "RadAjaxManager1"
+            ajaxManager.ApplyStyleSheetSkin(Me)
+            ajaxManager.ID = "RadAjaxManager1"
             ' This goes in through IAttributeAccessor as the string "3600", not as a typed
             ' property.
             CType(ajaxManager, IAttributeAccessor).SetAttribute("AsyncPostBackTimeout", "3600")
@@ -487,7 +487,7 @@ Namespace ASP
             Me.Image2 = titleImage
             ' The stylesheet skin is applied first, so the ImageUrl and ImageAlign set below take
             ' precedence over the skin.
-            titleImage.ApplyStyleSheetSkin(CType(Me, Page))
+            titleImage.ApplyStyleSheetSkin(Me)
             titleImage.ID = "Image2"
             titleImage.ImageUrl = "~/images/black-upgrade-16.png"
             titleImage.ImageAlign = WebControls.ImageAlign.Baseline
@@ -516,7 +516,7 @@ Namespace ASP
             Me.UserID = label
             ' The theme skin is applied before Text is set, so the caption set below is not
             ' replaced by the skin.
-            label.ApplyStyleSheetSkin(CType(Me, Page))
+            label.ApplyStyleSheetSkin(Me)
             label.ID = "UserID"
             ' Text starts as the caption alone, and any value shown must be set through Me.UserID
             ' after the tree is built. The same rule holds for the five labels that follow.
@@ -536,7 +536,7 @@ Namespace ASP
         Private Function __BuildControlFirstName() As WebControls.Label
             Dim label As New WebControls.Label()
             Me.FirstName = label
-            label.ApplyStyleSheetSkin(CType(Me, Page))
+            label.ApplyStyleSheetSkin(Me)
             label.ID = "FirstName"
             label.Text = "FirstName: "
             Me.__PageInspector_SetTraceData(New Object() {label, Nothing, 6599, 72, False})
@@ -554,7 +554,7 @@ Namespace ASP
         Private Function __BuildControlSurname() As WebControls.Label
             Dim label As New WebControls.Label()
             Me.Surname = label
-            label.ApplyStyleSheetSkin(CType(Me, Page))
+            label.ApplyStyleSheetSkin(Me)
             label.ID = "Surname"
             label.Text = "Surname: "
             Me.__PageInspector_SetTraceData(New Object() {label, Nothing, 6715, 68, False})
@@ -579,7 +579,7 @@ Namespace ASP
             ' This label is for the signed-in user. It shows the same caption as UserID but is a
             ' separate control.
             Me.CurrentUserID = label
-            label.ApplyStyleSheetSkin(CType(Me, Page))
+            label.ApplyStyleSheetSkin(Me)
             label.ID = "CurrentUserID"
             label.Text = "UserID: "
             Me.__PageInspector_SetTraceData(New Object() {label, Nothing, 7066, 73, False})
@@ -597,7 +597,7 @@ Namespace ASP
         Private Function __BuildControlCurrentFirstName() As WebControls.Label
             Dim label As New WebControls.Label()
             Me.CurrentFirstName = label
-            label.ApplyStyleSheetSkin(CType(Me, Page))
+            label.ApplyStyleSheetSkin(Me)
             label.ID = "CurrentFirstName"
             label.Text = "FirstName: "
             Me.__PageInspector_SetTraceData(New Object() {label, Nothing, 7183, 79, False})
@@ -615,7 +615,7 @@ Namespace ASP
         Private Function __BuildControlCurrentSurname() As WebControls.Label
             Dim label As New WebControls.Label()
             Me.CurrentSurname = label
-            label.ApplyStyleSheetSkin(CType(Me, Page))
+            label.ApplyStyleSheetSkin(Me)
             label.ID = "CurrentSurname"
             label.Text = "Surname: "
             Me.__PageInspector_SetTraceData(New Object() {label, Nothing, 7306, 75, False})
@@ -640,7 +640,7 @@ Namespace ASP
             ' are added fixes where the logo, title image and six labels appear in the text.
             Dim codeBlock As New Telerik.Web.UI.RadCodeBlock()
             Me.RadCodeBlock2 = codeBlock
-            CType(codeBlock, Control).ID = "RadCodeBlock2"
+            codeBlock.ID = "RadCodeBlock2"
             Dim headerStart As LiteralControl = Me.__BuildControl__control24()
             Dim surnameLabel As WebControls.Label
             Dim currentUserHeading As LiteralControl
