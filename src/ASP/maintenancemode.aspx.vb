@@ -342,8 +342,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control15(__ctrl As Telerik.Web.UI.AjaxUpdatedControlsCollection)
-            Dim updatedControl As Telerik.Web.UI.AjaxUpdatedControl = Me.__BuildControl__control16()
-            __ctrl.Add(updatedControl)
+            __ctrl.Add(Me.__BuildControl__control16())
         End Sub
 
         <DebuggerNonUserCode()>
@@ -363,8 +362,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control18(__ctrl As Telerik.Web.UI.AjaxUpdatedControlsCollection)
-            Dim updatedControl As Telerik.Web.UI.AjaxUpdatedControl = Me.__BuildControl__control19()
-            __ctrl.Add(updatedControl)
+            __ctrl.Add(Me.__BuildControl__control19())
         End Sub
 
         <DebuggerNonUserCode()>
@@ -384,8 +382,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control21(__ctrl As Telerik.Web.UI.AjaxUpdatedControlsCollection)
-            Dim updatedControl As Telerik.Web.UI.AjaxUpdatedControl = Me.__BuildControl__control22()
-            __ctrl.Add(updatedControl)
+            __ctrl.Add(Me.__BuildControl__control22())
         End Sub
 
         <DebuggerNonUserCode()>
