@@ -41,12 +41,12 @@ Partial Class help_maintenancemode
         Dim SQLStatement As String = ""
         Dim Reader As OleDb.OleDbDataReader = Nothing
         Dim ExecuteSQL As OleDb.OleDbCommand = Nothing
-        Dim AccountTypesConn As OleDb.OleDbConnection = Nothing
+        Dim UserAccountsConn As OleDb.OleDbConnection = Nothing
 
         Try
 
-            AccountTypesConn = New OleDb.OleDbConnection("Provider=SQLNCLI11;" & ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
-            AccountTypesConn.Open()
+            UserAccountsConn = New OleDb.OleDbConnection("Provider=SQLNCLI11;" & ConfigurationManager.ConnectionStrings("PasswordstateConnectionString").ConnectionString)
+            UserAccountsConn.Open()
 
 
             SQLStatement = "SELECT UserAccounts.UserID, UserAccounts.FirstName, UserAccounts.Surname, SystemSettings.MaintenanceModeUserID "
@@ -54,7 +54,7 @@ Partial Class help_maintenancemode
             SQLStatement += "INNER Join [SystemSettings] On SystemSettings.MaintenanceModeUserID = UserAccounts.UserID"
 
 
-            ExecuteSQL = New OleDb.OleDbCommand(SQLStatement, AccountTypesConn)
+            ExecuteSQL = New OleDb.OleDbCommand(SQLStatement, UserAccountsConn)
             Reader = ExecuteSQL.ExecuteReader()
 
             If Reader.HasRows = True Then
@@ -93,7 +93,7 @@ Partial Class help_maintenancemode
             ' Runs on the error path too, so the reader and connection are always released.
             If Reader IsNot Nothing Then Reader.Dispose()
             If ExecuteSQL IsNot Nothing Then ExecuteSQL.Dispose()
-            If AccountTypesConn IsNot Nothing Then AccountTypesConn.Dispose()
+            If UserAccountsConn IsNot Nothing Then UserAccountsConn.Dispose()
 
         End Try
 
